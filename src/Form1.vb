@@ -41,8 +41,9 @@ Public Class Form1
         End Try
     End Sub
 
-    Private Sub Form1_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form1_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load, MyBase.Shown
         Try
+            ConferirPasta_Criar_OU_Abrir_Pasta("C:\Taltedex_\Impressoes_")
             ConfiguracoesIfood()
             ' These copies run after ConfiguracoesIfood, so they take the values loaded from
             ' settings, not the designer defaults.
@@ -267,9 +268,9 @@ Public Class Form1
                         Dim sr As New StreamReader(caminhoArquivo)
                         Try
                             If TextoNormal = "" Then
-                                TextoNormal = Texto_Normal_Ifood(sr.ReadToEnd)
+                                TextoNormal = RemoveAccentsIfood(sr.ReadToEnd)
                             Else
-                                TextoNormal = TextoNormal & vbNewLine & Texto_Normal_Ifood(sr.ReadToEnd)
+                                TextoNormal = TextoNormal & vbNewLine & RemoveAccentsIfood(sr.ReadToEnd)
                             End If
                         Catch ex As Exception
                         Finally

@@ -82,7 +82,7 @@ Partial Public Class FormMP2032
 
     End Sub
 
-    Private Sub FormMP2032_Load(sender As System.Object, e As System.EventArgs)
+    Private Sub FormMP2032_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         cbModeloImp.Items.Add("MP 20 CI")
         cbModeloImp.Items.Add("MP 20 MI")

@@ -372,7 +372,7 @@ Module Impressao_VipPrinter
 
             Try
                 p.AlignLeft()
-                p.BoldMode(Texto_Normal(CabecalhoI1))
+                p.BoldMode(Form1.RemoveAccentsIfood(CabecalhoI1))
             Catch ex As Exception
 
             End Try
@@ -381,7 +381,7 @@ Module Impressao_VipPrinter
             Try
                 p.Separator()
                 p.AlignCenter()
-                p.WriteLine(Texto_Normal(CabecalhoI2))
+                p.WriteLine(Form1.RemoveAccentsIfood(CabecalhoI2))
             Catch ex As Exception
 
             End Try
@@ -413,7 +413,7 @@ Module Impressao_VipPrinter
                             Dim colunas1 As String = c1 & " | " & c2 & " |"
                             Dim colunas2 As String = c3 & " | " & c4 & " | " & c5
                             p.AlignLeft()
-                            p.BoldMode(Texto_Normal(colunas1 & " " & colunas2))
+                            p.BoldMode(Form1.RemoveAccentsIfood(colunas1 & " " & colunas2))
 
                         ElseIf (parte2.Substring(0, 3) = "pd-") Then
                             Dim parte3 As String = parte1.Remove(0, 3)
@@ -437,13 +437,13 @@ Module Impressao_VipPrinter
                                     ' so "2" becomes "2   " (4 chars) and "10" becomes "10 ". A
                                     ' quantity of more than five characters gives a negative
                                     ' width, throws, and the line is skipped.
-                                    p.WriteLine(c1.PadRight(margemnormal - TamNumeroQuantidade) & Texto_Normal(partesC2l))
+                                    p.WriteLine(c1.PadRight(margemnormal - TamNumeroQuantidade) & Form1.RemoveAccentsIfood(partesC2l))
 
                                 Else
                                     Dim espaco As String = ""
                                     p.AlignLeft()
                                     ' Continuation lines get five spaces in place of the quantity.
-                                    p.WriteLine(espaco.PadRight(margemnormal) & Texto_Normal(partesC2l))
+                                    p.WriteLine(espaco.PadRight(margemnormal) & Form1.RemoveAccentsIfood(partesC2l))
                                 End If
                                 contador = contador + 1
                             Next
@@ -488,7 +488,7 @@ Module Impressao_VipPrinter
                         Dim Dcont As Integer = 30
                         Dim TamNumeroQuantidade As Integer = Len(c2)
                         Dcont = Dcont - TamNumeroQuantidade
-                        Dim C3 = Texto_Normal(c1.PadRight(Dcont)) & c2
+                        Dim C3 = Form1.RemoveAccentsIfood(c1.PadRight(Dcont)) & c2
                         p.AlignRight()
                         p.WriteLine(C3)
                     End If
@@ -517,7 +517,7 @@ Module Impressao_VipPrinter
                         Dim Dcont As Integer = 30
                         Dim TamNumeroQuantidade As Integer = Len(c2)
                         Dcont = Dcont - TamNumeroQuantidade
-                        Dim C3 = Texto_Normal(c1.PadRight(Dcont)) & c2
+                        Dim C3 = Form1.RemoveAccentsIfood(c1.PadRight(Dcont)) & c2
                         p.AlignRight()
                         p.WriteLine(C3)
                     End If
@@ -530,7 +530,7 @@ Module Impressao_VipPrinter
             Try
                 p.Separator()
                 p.AlignLeft()
-                p.WriteLine(Texto_Normal(DadosdoCliente))
+                p.WriteLine(Form1.RemoveAccentsIfood(DadosdoCliente))
             Catch ex As Exception
 
             End Try

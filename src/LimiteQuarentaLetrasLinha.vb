@@ -65,7 +65,7 @@ Module LimiteQuarentaLetrasLinha
                             End If
                         End If
                         NewlengthOriginal = texto.Length
-                    Loop While NewlengthOriginal > 1
+                    Loop While NewlengthOriginal > 0
 
                 Else
                     msgOut = msgIn
@@ -163,7 +163,7 @@ Module LimiteQuarentaLetrasLinha
                             End If
                         End If
                         NewlengthOriginal = texto.Length
-                    Loop While NewlengthOriginal > 1
+                    Loop While NewlengthOriginal > 0
 
                 Else
                     msgOut = msgIn
@@ -240,7 +240,7 @@ Module LimiteQuarentaLetrasLinha
                             End If
                         End If
                         NewlengthOriginal = texto.Length
-                    Loop While NewlengthOriginal > 1
+                    Loop While NewlengthOriginal > 0
 
                 Else
                     msgOut = msgIn

@@ -1,0 +1,87 @@
+Imports System.Reflection
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Helpers shared by the tests: a scratch folder, the printer file every print goes to (the
+''' module ImpressaoIfood reads the printer path once), waiting while forms process their
+''' messages, and closing the message boxes the program shows.
+''' </summary>
+Module Apoio
+    Public ReadOnly Impressora As String = Path.Combine(Path.GetTempPath(), "ImpressaoIfoodTestes", "impressora.txt")
+
+    Public Function PastaTemporaria() As String
+        Dim pasta As String = Path.Combine(Path.GetTempPath(), "ImpressaoIfoodTestes", Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(pasta)
+        Return pasta
+    End Function
+
+    ''' <summary>Points the order printing at Impressora, empty, with the given model.</summary>
+    Public Sub ConfigurarImpressao(modelo As String)
+        Directory.CreateDirectory(Path.GetDirectoryName(Impressora))
+        File.Delete(Impressora)
+        My.Settings.CaminhoImpressoraIfood = Impressora
+        My.Settings.ModeloImpressoraIfood = modelo
+        My.Settings.UsarImpressaoVipPrinter = "Nao"
+        My.Settings.Vias_Impressao_Pedido_Ifood = "1"
+        My.Settings.SaltosImpressoraCaixa = "2"
+    End Sub
+
+    ''' <summary>
+    ''' Waits for condicao, processing this thread's messages unless bombear is False: the wait
+    ''' screen runs its own message loop on another thread, and Mono's X11 driver can deadlock
+    ''' when both threads read the display while it closes.
+    ''' </summary>
+    Public Function Esperar(condicao As Func(Of Boolean), Optional segundos As Integer = 20, Optional bombear As Boolean = True) As Boolean
+        Dim limite As DateTime = Now.AddSeconds(segundos)
+        Do Until condicao()
+            If Now > limite Then Return False
+            If bombear Then Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Opens a new form as the program does. Messages still pending for forms of earlier tests are
+    ''' processed first: under Mono a form disposed without them can take the next form with it.
+    ''' </summary>
+    Public Function Abrir(Of T As {Form, New})() As T
+        For i As Integer = 1 To 10
+            Application.DoEvents()
+        Next
+        Dim f As New T
+        f.Show()
+        Return f
+    End Function
+
+    Public Function FormAberto(nomeTipo As String) As Form
+        Return Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = nomeTipo)
+    End Function
+
+    ''' <summary>Raises a control's event as a click of the user would.</summary>
+    Public Sub Disparar(alvo As Object, metodo As String, args As EventArgs)
+        alvo.GetType().GetMethod(metodo, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public,
+                                 Nothing, {args.GetType()}, Nothing).Invoke(alvo, {args})
+    End Sub
+
+    ''' <summary>
+    ''' Runs acao and returns the texts of the message boxes it shows, closing each one.
+    ''' </summary>
+    Public Function Mensagens(acao As Action) As List(Of String)
+        Dim textos As New List(Of String)
+        Using relogio As New Timer With {.Interval = 50}
+            AddHandler relogio.Tick,
+                Sub()
+                    Dim caixa As Form = FormAberto("MessageBoxForm")
+                    If caixa IsNot Nothing AndAlso caixa.Visible Then
+                        textos.Add(CStr(caixa.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(caixa)))
+                        caixa.Close()
+                    End If
+                End Sub
+            relogio.Start()
+            acao()
+        End Using
+        Return textos
+    End Function
+End Module
