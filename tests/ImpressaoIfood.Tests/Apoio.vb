@@ -55,6 +55,11 @@ Module Apoio
         Return f
     End Function
 
+    ''' <summary>A control the form keeps private, by its name.</summary>
+    Public Function Controle(Of T)(dono As Form, nome As String) As T
+        Return CType(dono.GetType().GetProperty(nome, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dono), T)
+    End Function
+
     Public Function FormAberto(nomeTipo As String) As Form
         Return Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = nomeTipo)
     End Function
