@@ -210,19 +210,19 @@ Module ImpressaoIfood
                 orientacao = My.Settings.OrientCaixa
                 If layoutPorDll = "nao" Then
 
-                    Dim Orientacao2 As String = Form1.txtOrientacaoDE.Text
+                    Dim Orientacao2 As String = orientacao
                     Dim OrientacaoFinal As String = 0
                     If Orientacao2 = "Direita" Then
-                        OrientacaoFinal = eLeft
+                        OrientacaoFinal = eRight
                     End If
                     If Orientacao2 = "Esquerda" Then
-                        OrientacaoFinal = eRight
+                        OrientacaoFinal = eLeft
                     End If
                     If Orientacao2 = "Centro" Then
                         OrientacaoFinal = eCentre
                     End If
 
-                    Dim TamanhoLetra2 As String = My.Settings.TamOrcamento
+                    Dim TamanhoLetra2 As String = My.Settings.TamCaixa
                     Dim TamanhoLetraFinal As String = 0
                     If TamanhoLetra2 = "G" Then
                         TamanhoLetraFinal = eBigCharOff

@@ -16,6 +16,20 @@ Module Apoio
         Return pasta
     End Function
 
+    ''' <summary>
+    ''' The file where the printer stand-ins put what reaches the printer or port of that name
+    ''' (SAIDA_IMPRESSORAS is not set here: the working folder), emptied.
+    ''' </summary>
+    Public Function Saida(nome As String) As String
+        Dim arquivo As String = Path.Combine(Environment.CurrentDirectory, nome.Replace("/", "_").Replace("\", "_").Replace(":", "_"))
+        File.Delete(arquivo)
+        Return arquivo
+    End Function
+
+    Public Function LerBytes(arquivo As String) As String
+        Return File.ReadAllText(arquivo, Text.Encoding.GetEncoding(28591))
+    End Function
+
     ''' <summary>Points the order printing at Impressora, empty, with the given model.</summary>
     Public Sub ConfigurarImpressao(modelo As String)
         Directory.CreateDirectory(Path.GetDirectoryName(Impressora))

@@ -26,4 +26,51 @@ Public Class ImpressaoTestes
         Assert.False(File.Exists(Impressora))
         Assert.StartsWith("Pedido 10", File.ReadAllText(PastaImpressoes & "\CupomPedidoIfood.txt"))
     End Sub
+
+    Private Shared ReadOnly Esc As String = ChrW(27)
+
+    <Fact>
+    Public Sub Perto_EnviaTamanhoEAlinhamentoCopiaOTextoECorta()
+        ConfigurarImpressao("Perto")
+        My.Settings.OrientCaixa = "Direita"
+        My.Settings.TamCaixa = "P"
+        Dim comandos As String = Saida(Impressora)
+        ImpressaoPedidoIfood("Pedido 11")
+        Assert.Equal("Pedido 11", File.ReadAllText(Impressora).TrimEnd())
+        Assert.Equal(Esc & "!" & ChrW(1) & Esc & "a2" & Esc & "a1" & Esc & "@" & Esc & "i" & vbCrLf, LerBytes(comandos))
+    End Sub
+
+    <Fact>
+    Public Sub BematechMP4200_ImprimeOArquivoPeloDriverECorta()
+        ConfigurarImpressao("Bematech MP-4200")
+        My.Settings.CaminhoImprCaixa = "USB"
+        Dim porta As String = Saida("USB")
+        ImpressaoPedidoIfood("Pedido 12")
+        Assert.Equal("Pedido 12" & vbLf & vbLf & vbCrLf & Esc & "m", LerBytes(porta))
+        Assert.False(File.Exists(Impressora))
+    End Sub
+
+    <Fact>
+    Public Sub DarumaDR700_EnviaOTextoComAsTagsEOsSaltos()
+        ConfigurarImpressao("Daruma DR700")
+        My.Settings.OrientCaixa = "Centro"
+        My.Settings.TamCaixa = "G"
+        Dim daruma As String = Saida("DarumaFramework")
+        ImpressaoPedidoIfood("Pedido 13")
+        Dim grande As String = Esc & "W" & ChrW(1) & Esc & "d" & ChrW(1), normal As String = Esc & "W" & ChrW(0) & Esc & "d" & ChrW(0)
+        Assert.Equal(grande & Esc & "j" & ChrW(1) & "Pedido 13" & vbLf & vbLf & Esc & "j" & ChrW(0) & normal & vbLf & vbLf, LerBytes(daruma))
+    End Sub
+
+    <Fact>
+    Public Sub ImpressaoVip_EnviaOCupomComoUmTrabalhoRaw()
+        ConfigurarImpressao("Elgin")
+        My.Settings.UsarImpressaoVipPrinter = "Sim"
+        My.Settings.OrientCaixa = "Esquerda"
+        My.Settings.TamCaixa = "P"
+        Dim trabalho As String = Saida(Impressora)
+        ImpressaoPedidoIfood("Pedido 14")
+        Assert.Equal(Esc & "@" & Esc & "a" & ChrW(0) & ChrW(29) & "!" & ChrW(0) & Esc & "!" & ChrW(1) & "Pedido 14" & vbLf & vbLf & vbLf &
+                     Esc & "!" & ChrW(0) & vbLf & ChrW(29) & "VB" & ChrW(0), LerBytes(trabalho))
+        Assert.False(File.Exists(Impressora))
+    End Sub
 End Class
