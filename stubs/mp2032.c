@@ -19,6 +19,7 @@ int IniciaPorta(const char *nome)
 {
     if (porta) fclose(porta);
     porta = nome && *nome ? abrir_saida(nome) : NULL;
+    if (porta) setvbuf(porta, NULL, _IONBF, 0);
     return porta != NULL;
 }
 

@@ -1,10 +1,88 @@
 Public Class FormMP2032Testes
+    Private Shared ReadOnly Esc As String = ChrW(27)
+
+    ''' <summary>Model MP 4200 TH on port USB, as the connection tab does; returns its messages.</summary>
+    Private Shared Function Conectar(f As FormMP2032, porta As String, Optional ip As String = "") As List(Of String)
+        Controle(Of ComboBox)(f, "cbModeloImp").SelectedItem = "MP 4200 TH"
+        Controle(Of ComboBox)(f, "cbPorta").SelectedItem = porta
+        Controle(Of TextBox)(f, "txtIpImpressora").Text = ip
+        Return Mensagens(Sub() Disparar(Controle(Of Button)(f, "btnOk"), "OnClick", EventArgs.Empty))
+    End Function
+
+    Private Shared Function Clicar(f As FormMP2032, botao As String) As List(Of String)
+        Return Mensagens(Sub() Disparar(Controle(Of Button)(f, botao), "OnClick", EventArgs.Empty))
+    End Function
+
+    Private Shared Sub Marcar(f As FormMP2032, nome As String)
+        Controle(Of RadioButton)(f, nome).Checked = True
+    End Sub
+
     <Fact>
     Public Sub Abertura_PreencheModelosEPortas()
         Using f = Abrir(Of FormMP2032)()
             Assert.Equal(9, Controle(Of ComboBox)(f, "cbModeloImp").Items.Count)
             Assert.Equal("ETHERNET", Controle(Of ComboBox)(f, "cbPorta").Items(9))
             Assert.True(Controle(Of GroupBox)(f, "Centralizar").Visible)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Conexao_ModeloPortaEthernetEOk()
+        Using f = Abrir(Of FormMP2032)()
+            Assert.False(Controle(Of ComboBox)(f, "cbPorta").Enabled)
+            Assert.Equal({"Não foi possível conectar com a impressora!!!"}, Conectar(f, "ETHERNET"))
+            Assert.True(Controle(Of ComboBox)(f, "cbPorta").Enabled)
+            Assert.True(Controle(Of TextBox)(f, "txtIpImpressora").Visible)
+            Dim rede As String = Saida("10.0.0.5")
+            Assert.Equal({"Impressora conectada!!!"}, Conectar(f, "ETHERNET", "10.0.0.5"))
+            Clicar(f, "btnImprimirTextoSimples")
+            Assert.True(File.Exists(rede))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Texto_SimplesFormatadoECorte()
+        Using f = Abrir(Of FormMP2032)()
+            Dim porta As String = Saida("USB")
+            Conectar(f, "USB")
+            Clicar(f, "btnCaracterAcentuado")
+            Clicar(f, "btnImprimirTextoSimples")
+            Controle(Of TextBox)(f, "txtTextoFormatado").Text = "Oi"
+            Marcar(f, "radioButtonElite")
+            Controle(Of CheckBox)(f, "checkBoxEnfatizado").Checked = True
+            Clicar(f, "btnImprimirFormatado")
+            Assert.Equal({"Seleciona uma opção de corte!!!"}, Clicar(f, "btnCortarPapel"))
+            Marcar(f, "radioButtonCorteTotal")
+            Clicar(f, "btnCortarPapel")
+            Marcar(f, "radioButtonCorteParcial")
+            Clicar(f, "btnCortarPapel")
+            Dim formatado As String = Esc & "M" & Esc & "5" & Esc & "-" & ChrW(0) & Esc & "W" & ChrW(0) & Esc & "E" & "Oi" & vbCrLf & vbCrLf &
+                ChrW(18) & Esc & "P" & Esc & "5" & Esc & "-" & ChrW(0) & Esc & "W" & ChrW(0) & Esc & "F"
+            Assert.Equal("ãâéè?;:/{}[]ª|','.<>!@#$%¨&*()_+=" & vbCrLf & formatado & Esc & "w" & Esc & "m", LerBytes(porta))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CodigoDeBarras_ConfiguraAvisaEImprime()
+        Using f = Abrir(Of FormMP2032)()
+            Dim porta As String = Saida("USB")
+            Conectar(f, "USB")
+            Controle(Of TextBox)(f, "txtAltura").Text = "80"
+            Controle(Of TextBox)(f, "txtMargem").Text = "10"
+            Controle(Of TextBox)(f, "txtAltura").Text = "x"
+            Dim recusa = Assert.Throws(Of Reflection.TargetInvocationException)(Sub() Disparar(Controle(Of Button)(f, "btnConfiguraCodBarras"), "OnClick", EventArgs.Empty))
+            Assert.IsType(Of FormatException)(recusa.InnerException)
+            Controle(Of TextBox)(f, "txtAltura").Text = "80"
+            Marcar(f, "radioButtonBarrasMedias")
+            Marcar(f, "radioButtonAbaixoCod")
+            Marcar(f, "radioButtonFonteNormal")
+            Clicar(f, "btnConfiguraCodBarras")
+            Marcar(f, "radioButtonEan13")
+            Assert.Equal("012345678912", Controle(Of TextBox)(f, "txtCodigoBarras").Text)
+            Clicar(f, "btnImprimirBarras")
+            Dim gs As String = ChrW(29)
+            Dim configuracao As String = gs & "h" & ChrW(80) & gs & "w" & ChrW(3) & gs & "H" & ChrW(2) & gs & "f" & ChrW(0)
+            Assert.Equal(configuracao & gs & "L" & ChrW(10) & gs & "kC" & ChrW(12) & "012345678912" & vbLf, LerBytes(porta))
         End Using
     End Sub
 End Class
