@@ -34,4 +34,16 @@ Public Class ModulosTestes
         Assert.Equal("abcdefghi", LimitarCaracterPorLinha("abcdefghi", ""))
         Assert.Throws(Of InvalidCastException)(Function() LimitarCaracterPorLinha("abc", "x"))
     End Sub
+
+    <Fact>
+    Public Sub Corte_PorModeloDaConfiguracao()
+        Dim impressora As String = Path.Combine(PastaTemporaria(), "caixa")
+        Dim comandos As String = Saida(impressora)
+        My.Settings.ModeloImpressoraSat = "Epson T20"
+        Assert.True(CorteDeImpressao(impressora))
+        Assert.Equal(String.Concat(Enumerable.Repeat("     " & vbLf, 5)) & ChrW(27) & "i" & vbCrLf, LerBytes(comandos))
+        Assert.True(CorteDeImpressaoEntrega("Nenhum", impressora))
+        Assert.False(CorteDeImpressaoEntrega("Outra", impressora))
+        Assert.Equal(6, LerBytes(comandos).Count(Function(c) c = vbLf))
+    End Sub
 End Class
