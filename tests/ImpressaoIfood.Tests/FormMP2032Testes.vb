@@ -1,7 +1,7 @@
 Public Class FormMP2032Testes
     Private Shared ReadOnly Esc As String = ChrW(27)
 
-    ''' <summary>Model MP 4200 TH on port USB, as the connection tab does; returns its messages.</summary>
+    ''' <summary>Model MP 4200 TH on the given port, as the connection tab does; returns its messages.</summary>
     Private Shared Function Conectar(f As FormMP2032, porta As String, Optional ip As String = "") As List(Of String)
         Controle(Of ComboBox)(f, "cbModeloImp").SelectedItem = "MP 4200 TH"
         Controle(Of ComboBox)(f, "cbPorta").SelectedItem = porta
