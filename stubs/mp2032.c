@@ -157,14 +157,15 @@ static unsigned char *ler_bmp(const char *arquivo, int *largura, int *altura)
     return pontos;
 }
 
-/* GS v 0 with the picture turned by angulo (0, 90, 180 or 270) and scaled by escalaX / escalaY. */
+/* GS v 0 with the picture turned by angulo (0, 90, 180 or 270) and scaled by escala_x / escala_y
+   percent (the screen's boxes start at 100, the picture's own size). */
 static int imprimir_bmp(const char *arquivo, int escala_x, int escala_y, int angulo)
 {
     int w, h;
     unsigned char *p;
     if (!porta || !(p = ler_bmp(arquivo, &w, &h))) return 0;
     int virado = angulo == 90 || angulo == 270;
-    int sw = (virado ? h : w) * (escala_x > 0 ? escala_x : 1), sh = (virado ? w : h) * (escala_y > 0 ? escala_y : 1);
+    int sw = (virado ? h : w) * (escala_x > 0 ? escala_x : 100) / 100, sh = (virado ? w : h) * (escala_y > 0 ? escala_y : 100) / 100;
     int bw = (sw + 7) / 8;
     bytes(8, 29, 118, 48, 0, bw % 256, bw / 256, sh % 256, sh / 256);
     for (int y = 0; y < sh; y++)
@@ -188,7 +189,7 @@ static int imprimir_bmp(const char *arquivo, int escala_x, int escala_y, int ang
 
 int ImprimeBitmap(const char *arquivo, int modo)
 {
-    return imprimir_bmp(arquivo, 1, 1, modo == 1 ? 90 : 0);
+    return imprimir_bmp(arquivo, 100, 100, modo == 1 ? 90 : 0);
 }
 
 int ImprimeBmpEspecial(const char *arquivo, int escala_x, int escala_y, int angulo)

@@ -73,6 +73,11 @@ Public Class FormMP2032Testes
             Dim recusa = Assert.Throws(Of Reflection.TargetInvocationException)(Sub() Disparar(Controle(Of Button)(f, "btnConfiguraCodBarras"), "OnClick", EventArgs.Empty))
             Assert.IsType(Of FormatException)(recusa.InnerException)
             Controle(Of TextBox)(f, "txtAltura").Text = "80"
+            For Each marcado As String In {"radioButtonBarrasMedias", "radioButtonAbaixoCod", "radioButtonFonteNormal"}
+                Controle(Of RadioButton)(f, marcado).Checked = False
+            Next
+            Assert.Equal({"Selecione uma espessura para as barras", "Selecione uma posição para os caracteres", "Selecione um tipo de fonte"},
+                         Clicar(f, "btnConfiguraCodBarras"))
             Marcar(f, "radioButtonBarrasMedias")
             Marcar(f, "radioButtonAbaixoCod")
             Marcar(f, "radioButtonFonteNormal")
@@ -81,8 +86,64 @@ Public Class FormMP2032Testes
             Assert.Equal("012345678912", Controle(Of TextBox)(f, "txtCodigoBarras").Text)
             Clicar(f, "btnImprimirBarras")
             Dim gs As String = ChrW(29)
+            Dim semEscolha As String = gs & "h" & ChrW(80) & gs & "w" & ChrW(2) & gs & "H" & ChrW(0) & gs & "f" & ChrW(0)
             Dim configuracao As String = gs & "h" & ChrW(80) & gs & "w" & ChrW(3) & gs & "H" & ChrW(2) & gs & "f" & ChrW(0)
-            Assert.Equal(configuracao & gs & "L" & ChrW(10) & gs & "kC" & ChrW(12) & "012345678912" & vbLf, LerBytes(porta))
+            Assert.Equal(semEscolha & configuracao & gs & "L" & ChrW(10) & gs & "kC" & ChrW(12) & "012345678912" & vbLf, LerBytes(porta))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Imagem_RetratoPaisagemEspecialEAviso()
+        ' 3 x 2 dots, dark at the top left and the bottom right.
+        Dim bmp As String = Path.Combine(PastaTemporaria(), "logo.bmp")
+        Using imagem As New Bitmap(3, 2)
+            For x As Integer = 0 To 2
+                For y As Integer = 0 To 1
+                    imagem.SetPixel(x, y, If((x = 0 AndAlso y = 0) OrElse (x = 2 AndAlso y = 1), Color.Black, Color.White))
+                Next
+            Next
+            imagem.Save(bmp, Imaging.ImageFormat.Bmp)
+        End Using
+        Using f = Abrir(Of FormMP2032)()
+            Dim porta As String = Saida("USB")
+            Conectar(f, "USB")
+            Controle(Of TextBox)(f, "txtCaminhoImg").Text = bmp
+            Assert.Equal({"Selecione o modo de impressão!!!"}, Clicar(f, "btnImpImg"))
+            Marcar(f, "radioButtonRetrato")
+            Clicar(f, "btnImpImg")
+            Marcar(f, "radioButtonPaisagem")
+            Clicar(f, "btnImpImg")
+            Controle(Of TextBox)(f, "txtCaminhoImgEspecial").Text = bmp
+            Controle(Of TextBox)(f, "txtEscalaX").Text = "200"
+            Controle(Of TextBox)(f, "txtAnguloImgEsp").Text = "180"
+            Clicar(f, "btnImpImgEspecial")
+            Dim gs As String = ChrW(29) & "v0" & ChrW(0)
+            Assert.Equal(gs & ChrW(1) & ChrW(0) & ChrW(2) & ChrW(0) & ChrW(&H80) & ChrW(&H20) &
+                         gs & ChrW(1) & ChrW(0) & ChrW(3) & ChrW(0) & ChrW(&H40) & ChrW(0) & ChrW(&H80) &
+                         gs & ChrW(1) & ChrW(0) & ChrW(2) & ChrW(0) & ChrW(&HC0) & ChrW(&HC), LerBytes(porta))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Testes_ComandosEspeciaisEArquivoTexto()
+        Dim txt As String = Path.Combine(PastaTemporaria(), "cupom.txt")
+        File.WriteAllText(txt, "Cupom de teste" & vbCrLf)
+        Using f = Abrir(Of FormMP2032)()
+            Dim porta As String = Saida("USB")
+            Conectar(f, "USB")
+            Assert.Equal({"Selecione um comando!!!!"}, Clicar(f, "btnComandoEspecial"))
+            Marcar(f, "radioButtonAbrirGaveta")
+            ' Mono hands a Declare's String over as UTF-8 and copies it back by its length in chars:
+            ' the drawer's char 140 takes two bytes, so the copy-back throws once the command is sent.
+            Dim copia = Assert.Throws(Of Reflection.TargetInvocationException)(Sub() Clicar(f, "btnComandoEspecial"))
+            Assert.IsType(Of ArgumentException)(copia.InnerException)
+            For Each comando As String In {"radioButtonSaltoLinha", "radioButtonGuilhotinhaParcial", "radioButtonGuilhotinhaTotal"}
+                Marcar(f, comando)
+                Clicar(f, "btnComandoEspecial")
+            Next
+            Controle(Of TextBox)(f, "txtCaminhoArquivo").Text = txt
+            Clicar(f, "btnImprimirArquivo")
+            Assert.Equal(Esc & "v" & ChrW(&H8C) & vbCrLf & Esc & "m" & Esc & "w" & "Cupom de teste" & vbCrLf, LerBytes(porta))
         End Using
     End Sub
 End Class
