@@ -146,4 +146,51 @@ Public Class FormMP2032Testes
             Assert.Equal(Esc & "v" & ChrW(&H8C) & vbCrLf & Esc & "m" & Esc & "w" & "Cupom de teste" & vbCrLf, LerBytes(porta))
         End Using
     End Sub
+
+    ''' <summary>Every receipt style setting (Cab, Corp and Rod) "0", then the given name=value pairs.</summary>
+    Private Shared Sub Estilos(ParamArray valores As String())
+        For Each estilo In GetType(My.MySettings).GetProperties().Where(Function(p) {"Cab", "Corp", "Rod"}.Any(Function(c) p.Name.StartsWith(c)))
+            My.Settings(estilo.Name) = "0"
+        Next
+        For Each par In valores.Select(Function(v) v.Split("="c))
+            My.Settings(par(0)) = par(1)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub Cupons_ImprimemComOsEstilosSalvosESalvamOsNovos()
+        Estilos("CabtLetraPedido=3", "CabItalicoPedido=1", "CorptLetraPedido=2", "RodtLetraPedido=1", "RodEnfatizadoPedido=1",
+                "CabTLetraPadrao=1", "CabSublinhadoPadaro=1", "CorpTLetraPadao=3", "RodTLetraPadrao=2", "RodExpandidoPadrao=1")
+        Dim estilo = Function(letra As String, i As Integer, s As Integer, x As Integer, e As Integer) _
+            letra & Esc & If(i = 1, "4", "5") & Esc & "-" & ChrW(s) & Esc & "W" & ChrW(x) & Esc & If(e = 1, "E", "F")
+        Dim bloco = Function(comEstilo As String, texto As String) comEstilo & texto & vbCrLf & vbCrLf & ChrW(18) & estilo(Esc & "P", 0, 0, 0, 0)
+        Dim linha As String = New String("-"c, 40) & vbCrLf
+        Using f = Abrir(Of FormMP2032)()
+            Dim porta As String = Saida("USB")
+            Conectar(f, "USB")
+            Controle(Of TextBox)(f, "txtCabecalho").Text = "Cab"
+            Controle(Of TextBox)(f, "txtcorpo").Text = "Corpo"
+            Controle(Of TextBox)(f, "txtrodape").Text = "Rod"
+            Clicar(f, "btnImprimirCupom")
+            Clicar(f, "btnImpressaoPadrao")
+            Assert.Equal(linha & bloco(estilo(Esc & "M", 1, 0, 0, 0), "Cab") & linha & bloco(estilo(Esc & "P", 0, 0, 0, 0), "Corpo") & linha &
+                         bloco(estilo(ChrW(15), 0, 0, 0, 1), "Rod") & linha & Esc & "w" &
+                         bloco(estilo(ChrW(15), 0, 1, 0, 0), "Cab") & linha & bloco(estilo(Esc & "M", 0, 0, 0, 0), "Corpo") & linha &
+                         bloco(estilo(Esc & "P", 0, 0, 1, 0), "Rod") & linha & Esc & "w", LerBytes(porta))
+            Marcar(f, "radCabNomal")
+            Controle(Of CheckBox)(f, "ckbxCabItalico").Checked = False
+            Clicar(f, "btnSalvarCupomPedido")
+            Marcar(f, "radCorpNormalPadrao")
+            Clicar(f, "btnSalvarImpPadrao")
+            Assert.Equal({"2", "0", "1", "2", "1"}, {My.Settings.CabtLetraPedido, My.Settings.CabItalicoPedido, My.Settings.RodEnfatizadoPedido,
+                                                     My.Settings.CorpTLetraPadao, My.Settings.RodExpandidoPadrao})
+            Clicar(f, "btnCancelar")
+            Assert.True(f.IsDisposed)
+        End Using
+        Using outra = Abrir(Of FormMP2032)()
+            Assert.True(Controle(Of RadioButton)(outra, "radCabNomal").Checked)
+            Assert.False(Controle(Of CheckBox)(outra, "ckbxCabItalico").Checked)
+            Assert.True(Controle(Of RadioButton)(outra, "radCorpNormalPadrao").Checked)
+        End Using
+    End Sub
 End Class
