@@ -103,4 +103,22 @@ Module Apoio
         End Using
         Return textos
     End Function
+
+    ''' <summary>Every receipt style setting (Cab, Corp and Rod) "0", then the given name=value pairs.</summary>
+    Public Sub Estilos(ParamArray valores As String())
+        For Each estilo In GetType(My.MySettings).GetProperties().Where(Function(p) {"Cab", "Corp", "Rod"}.Any(Function(c) p.Name.StartsWith(c)))
+            My.Settings(estilo.Name) = "0"
+        Next
+        For Each par In valores.Select(Function(v) v.Split("="c))
+            My.Settings(par(0)) = par(1)
+        Next
+    End Sub
+
+    ''' <summary>What FormataTX reaches the port as: the style (size 1, 2 or 3, then the four flags), the text, the styles reset.</summary>
+    Public Function Formatado(letra As Integer, italico As Integer, sublinhado As Integer, expandido As Integer, enfatizado As Integer, texto As String) As String
+        Dim esc As String = ChrW(27)
+        Dim estilo = Function(l As Integer, i As Integer, s As Integer, x As Integer, e As Integer) _
+            If(l = 1, ChrW(15), esc & If(l = 3, "M", "P")) & esc & If(i = 1, "4", "5") & esc & "-" & ChrW(s) & esc & "W" & ChrW(x) & esc & If(e = 1, "E", "F")
+        Return estilo(letra, italico, sublinhado, expandido, enfatizado) & texto & ChrW(18) & estilo(2, 0, 0, 0, 0)
+    End Function
 End Module

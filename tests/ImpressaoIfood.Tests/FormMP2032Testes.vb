@@ -56,9 +56,7 @@ Public Class FormMP2032Testes
             Clicar(f, "btnCortarPapel")
             Marcar(f, "radioButtonCorteParcial")
             Clicar(f, "btnCortarPapel")
-            Dim formatado As String = Esc & "M" & Esc & "5" & Esc & "-" & ChrW(0) & Esc & "W" & ChrW(0) & Esc & "E" & "Oi" & vbCrLf & vbCrLf &
-                ChrW(18) & Esc & "P" & Esc & "5" & Esc & "-" & ChrW(0) & Esc & "W" & ChrW(0) & Esc & "F"
-            Assert.Equal("ãâéè?;:/{}[]ª|','.<>!@#$%¨&*()_+=" & vbCrLf & formatado & Esc & "w" & Esc & "m", LerBytes(porta))
+            Assert.Equal("ãâéè?;:/{}[]ª|','.<>!@#$%¨&*()_+=" & vbCrLf & Formatado(3, 0, 0, 0, 1, "Oi" & vbCrLf & vbCrLf) & Esc & "w" & Esc & "m", LerBytes(porta))
         End Using
     End Sub
 
@@ -147,24 +145,11 @@ Public Class FormMP2032Testes
         End Using
     End Sub
 
-    ''' <summary>Every receipt style setting (Cab, Corp and Rod) "0", then the given name=value pairs.</summary>
-    Private Shared Sub Estilos(ParamArray valores As String())
-        For Each estilo In GetType(My.MySettings).GetProperties().Where(Function(p) {"Cab", "Corp", "Rod"}.Any(Function(c) p.Name.StartsWith(c)))
-            My.Settings(estilo.Name) = "0"
-        Next
-        For Each par In valores.Select(Function(v) v.Split("="c))
-            My.Settings(par(0)) = par(1)
-        Next
-    End Sub
-
     <Fact>
     Public Sub Cupons_ImprimemComOsEstilosSalvosESalvamOsNovos()
         Estilos("CabtLetraPedido=3", "CabItalicoPedido=1", "CorptLetraPedido=2", "RodtLetraPedido=1", "RodEnfatizadoPedido=1",
                 "CabTLetraPadrao=1", "CabSublinhadoPadaro=1", "CorpTLetraPadao=3", "RodTLetraPadrao=2", "RodExpandidoPadrao=1")
-        Dim estilo = Function(letra As String, i As Integer, s As Integer, x As Integer, e As Integer) _
-            letra & Esc & If(i = 1, "4", "5") & Esc & "-" & ChrW(s) & Esc & "W" & ChrW(x) & Esc & If(e = 1, "E", "F")
-        Dim bloco = Function(comEstilo As String, texto As String) comEstilo & texto & vbCrLf & vbCrLf & ChrW(18) & estilo(Esc & "P", 0, 0, 0, 0)
-        Dim linha As String = New String("-"c, 40) & vbCrLf
+        Dim linha As String = New String("-"c, 40) & vbCrLf, par As String = vbCrLf & vbCrLf
         Using f = Abrir(Of FormMP2032)()
             Dim porta As String = Saida("USB")
             Conectar(f, "USB")
@@ -173,10 +158,10 @@ Public Class FormMP2032Testes
             Controle(Of TextBox)(f, "txtrodape").Text = "Rod"
             Clicar(f, "btnImprimirCupom")
             Clicar(f, "btnImpressaoPadrao")
-            Assert.Equal(linha & bloco(estilo(Esc & "M", 1, 0, 0, 0), "Cab") & linha & bloco(estilo(Esc & "P", 0, 0, 0, 0), "Corpo") & linha &
-                         bloco(estilo(ChrW(15), 0, 0, 0, 1), "Rod") & linha & Esc & "w" &
-                         bloco(estilo(ChrW(15), 0, 1, 0, 0), "Cab") & linha & bloco(estilo(Esc & "M", 0, 0, 0, 0), "Corpo") & linha &
-                         bloco(estilo(Esc & "P", 0, 0, 1, 0), "Rod") & linha & Esc & "w", LerBytes(porta))
+            Assert.Equal(linha & Formatado(3, 1, 0, 0, 0, "Cab" & par) & linha & Formatado(2, 0, 0, 0, 0, "Corpo" & par) & linha &
+                         Formatado(1, 0, 0, 0, 1, "Rod" & par) & linha & Esc & "w" &
+                         Formatado(1, 0, 1, 0, 0, "Cab" & par) & linha & Formatado(3, 0, 0, 0, 0, "Corpo" & par) & linha &
+                         Formatado(2, 0, 0, 1, 0, "Rod" & par) & linha & Esc & "w", LerBytes(porta))
             Marcar(f, "radCabNomal")
             Controle(Of CheckBox)(f, "ckbxCabItalico").Checked = False
             Clicar(f, "btnSalvarCupomPedido")

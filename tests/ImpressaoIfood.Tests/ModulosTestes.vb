@@ -46,4 +46,47 @@ Public Class ModulosTestes
         Assert.False(CorteDeImpressaoEntrega("Outra", impressora))
         Assert.Equal(6, LerBytes(comandos).Count(Function(c) c = vbLf))
     End Sub
+
+    Private Shared ReadOnly Esc As String = ChrW(27), Gs As String = ChrW(29)
+
+    <Fact>
+    Public Sub Mp4200_PedidoUnitarioComOsEstilosDoPedidoEModeloDesconhecido()
+        Estilos("CabtLetraPedido=3", "CorptLetraPedido=2", "CorpItalicoPedido=1", "RodtLetraPedido=1")
+        Dim porta As String = Saida("COM1")
+        Assert.False(iniciarPedidoUnitario("Outra", "COM1", "Cab", "Corpo", "", "Rod"))
+        Assert.False(File.Exists(porta))
+        Assert.True(iniciarPedidoUnitario("Bematech MP-4200", "COM1", "Cab", "Corpo", "", "Rod"))
+        Dim linha As String = New String("-"c, 40) & vbCrLf, par As String = vbCrLf & vbCrLf
+        Assert.Equal(linha & Formatado(3, 0, 0, 0, 0, "Cab" & par) & linha & Formatado(2, 1, 0, 0, 0, "Corpo" & par) & linha &
+                     Formatado(1, 0, 0, 0, 0, "Rod" & par) & linha & Esc & "w", LerBytes(porta))
+    End Sub
+
+    <Fact>
+    Public Sub Mp4200_CupomComArquivoCodigoDeBarrasEQrCode()
+        Dim cupom As String = Path.Combine(PastaTemporaria(), "cupom.txt")
+        File.WriteAllText(cupom, "Total 10,00" & vbCrLf)
+        Dim porta As String = Saida("COM2")
+        Assert.True(iniciarPortaMP2032("Bematech MP-2500", "COM2", "Loja", cupom, "123", "QR1", "", ""))
+        Dim inicio As String = Formatado(2, 0, 1, 0, 0, "Loja" & vbCrLf & vbCrLf) & "Total 10,00" & vbCrLf
+        Dim barras As String = Gs & "h" & ChrW(53) & Gs & "w" & ChrW(2) & Gs & "H" & ChrW(0) & Gs & "f" & ChrW(1) & Gs & "L" & ChrW(1) & Gs & "kI" & ChrW(3) & "123" & vbLf
+        Dim qr As String = Esc & "a" & ChrW(1) & Gs & "(k" & ChrW(3) & ChrW(0) & "1C" & ChrW(5) & Gs & "(k" & ChrW(3) & ChrW(0) & "1E1" &
+            Gs & "(k" & ChrW(6) & ChrW(0) & "1P0QR1" & Gs & "(k" & ChrW(3) & ChrW(0) & "1Q0" & Esc & "a" & ChrW(0)
+        Assert.Equal(inicio & barras & vbCrLf & qr & vbCrLf & Esc & "m", LerBytes(porta))
+        ' The NFC-e receipt leaves the barcode out when it has none.
+        porta = Saida("COM2")
+        Assert.True(IniciarPortaMP2032NFCe("Bematech MP-4200", "COM2", "Loja", cupom, "", "QR1", "", ""))
+        Assert.Equal(inicio & vbCrLf & qr & vbCrLf & Esc & "m", LerBytes(porta))
+    End Sub
+
+    <Fact>
+    Public Sub Mp4200_AbrePortaDaConfiguracaoEGaveta()
+        My.Settings.ModeloImpressoraSat = "Bematech MP-4200"
+        My.Settings.CaminhoImprCaixa = "COM3"
+        Dim porta As String = Saida("COM3")
+        AberturaPortaImpressoraBematech()
+        Assert.Equal("", LerBytes(porta))
+        ' Mono's copy-back of the drawer's char 140 throws after the command went out (see the tests tab); the module swallows it.
+        Assert.Equal(False, AbrirGavetaBematechAutomatico("COM3"))
+        Assert.Equal(Esc & "v" & ChrW(140), LerBytes(porta))
+    End Sub
 End Class
