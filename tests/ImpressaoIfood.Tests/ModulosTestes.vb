@@ -89,4 +89,79 @@ Public Class ModulosTestes
         Assert.Equal(False, AbrirGavetaBematechAutomatico("COM3"))
         Assert.Equal(Esc & "v" & ChrW(140), LerBytes(porta))
     End Sub
+
+    Private Shared ReadOnly Traco As String = New String("-"c, 48) & vbLf
+
+    ''' <summary>What the Vip.Printer stand-in sends for QrCode with Size1.</summary>
+    Private Shared Function QrVip(dados As String) As String
+        Dim k As String = Gs & "(k"
+        Return k & ChrW(4) & ChrW(0) & "1A2" & ChrW(0) & k & ChrW(3) & ChrW(0) & "1C" & ChrW(4) & k & ChrW(3) & ChrW(0) & "1E1" &
+            k & ChrW(dados.Length + 3) & ChrW(0) & "1P0" & dados & k & ChrW(3) & ChrW(0) & "1Q0" & vbLf
+    End Function
+
+    <Fact>
+    Public Sub Vip_LogoDe200EChaveSatEmDuasBarrasComQrCode()
+        Dim logo As String = Path.Combine(PastaTemporaria(), "Logo.JPG")
+        Try
+            TamanhoPadraoLogo(logo)
+            Assert.False(File.Exists(logo))
+            LogoPadraoVipPrinter = New Bitmap(4, 3)
+            TamanhoPadraoLogo(logo)
+            Using imagem As New Bitmap(logo)
+                Assert.Equal(New Size(200, 200), imagem.Size)
+                Assert.Equal(Imaging.ImageFormat.Png, imagem.RawFormat)
+            End Using
+            PastaLogoPadraoVipPrinter = logo
+            My.Settings.SaltosImpressoraCaixa = "0"
+            Dim caixa As String = Saida("CaixaSat")
+            Assert.True(VipPrinter_Sat("", "", "", "", "12345678", "QR1", "CaixaSat", "Bematech MP-4200"))
+            Dim barras = Function(codigo As String) Gs & "h" & ChrW(80) & Gs & "w" & ChrW(2) & Gs & "H" & ChrW(2) & Gs & "kI" & ChrW(6) & "{B" & codigo & vbLf
+            Dim impresso As String = LerBytes(caixa)
+            Assert.StartsWith(Esc & "@" & Esc & "a" & ChrW(1) & Gs & "v0" & ChrW(0) & ChrW(25) & ChrW(0) & ChrW(200) & ChrW(0), impresso)
+            Assert.EndsWith(vbLf & Esc & "a" & ChrW(1) & barras("1234") & Traco & barras("5678") & Traco & Esc & "a" & ChrW(1) & QrVip("QR1") & Traco & Esc & "m", impresso)
+            Assert.Equal(2 + 3 + 8 + 25 * 200 + 1, impresso.IndexOf(Esc & "a" & ChrW(1) & Gs & "h"))
+        Finally
+            LogoPadraoVipPrinter = Nothing
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Vip_NFCePorPrefixoDeLinha()
+        My.Settings.SaltosImpressoraCaixa = "1"
+        My.Settings.QuantidadeCaracterImpressaoCaixa = "14"
+        Dim caixa As String = Saida("CaixaNFCe")
+        Assert.True(VipPrinter_NFCe("", "Loja Ácme", "CNPJ 1", "pc-cod|desc|qtd|un|vl" & vbCrLf & "pd-2|X-Burguer Duplo" & vbCrLf & "pv-2|UN|10,00|20,00",
+                                    "vt-Total|20,00", "fp-Dinheiro|20,00", "Cliente", "CT-Consulte" & vbCrLf & "qrcode" & vbCrLf & "pr-Protocolo 1",
+                                    "Obrigado", "QR1", "CaixaNFCe", "Epson T20"))
+        Dim a = Function(n As Integer) Esc & "a" & ChrW(n)
+        Dim negrito = Function(texto As String) Esc & "E" & ChrW(1) & texto & vbLf & Esc & "E" & ChrW(0)
+        Dim condensado = Function(texto As String) Gs & "!" & ChrW(0) & Esc & "!" & ChrW(1) & texto & vbLf & Esc & "!" & ChrW(0)
+        Assert.Equal(Esc & "@" & a(0) & negrito("Loja Acme") & Traco & a(1) & "CNPJ 1" & vbLf &
+                     Traco & a(0) & negrito("COD | DESC | QTD | UN | VL") & a(0) & "2   X-Burguer " & vbLf & a(0) & "     Duplo" & vbLf &
+                     a(2) & "2   UN  X  10,00   20,00" & vbLf &
+                     Traco & a(2) & "Total".PadRight(25) & "20,00" & vbLf &
+                     Traco & a(0) & negrito("FORMA PAGAMENTO           VALOR PAGO R$") & a(2) & "Dinheiro".PadRight(25) & "20,00" & vbLf &
+                     Traco & a(0) & "Cliente" & vbLf &
+                     Traco & a(1) & condensado("Consulte") & Traco & a(1) & QrVip("QR1") & a(1) & condensado("Protocolo 1") &
+                     Traco & a(0) & condensado("Obrigado") & vbLf & Gs & "VB" & ChrW(0), LerBytes(caixa))
+    End Sub
+
+    <Fact>
+    Public Sub RawPrinterHelper_EnviaSoComAImpressoraAbertaNumTrabalho()
+        Dim trabalho As String = Saida("CaixaRaw")
+        Using prn As New RawPrinterHelper, semAbrir As New RawPrinterHelper
+            Assert.False(prn.OpenPrint(""))
+            Assert.False(prn.SendStringToPrinter("CaixaRaw", "antes"))
+            Assert.True(prn.OpenPrint("CaixaRaw"))
+            Assert.True(prn.SendStringToPrinter("CaixaRaw", "A"))
+            Assert.True(prn.SendStringToPrinterGrupo("CaixaRaw", "B"))
+            Assert.True(prn.SendStringToPrinter2("CaixaRaw", {27, 64}))
+            prn.ClosePrint()
+            Assert.False(prn.PrinterIsOpen)
+            Assert.False(prn.SendStringToPrinterGrupo("CaixaRaw", "depois"))
+            ' SendStringToPrinter2 writes without OpenPrint: the spooler refuses a handle never opened.
+            Assert.False(semAbrir.SendStringToPrinter2("CaixaRaw", {65}))
+        End Using
+        Assert.Equal("AB" & Esc & "@", LerBytes(trabalho))
+    End Sub
 End Class
