@@ -41,12 +41,14 @@ Public Class ImpressaoTestes
     End Sub
 
     <Fact>
-    Public Sub BematechMP4200_ImprimeOArquivoPeloDriverECorta()
+    Public Sub BematechMP4200_ImprimeCadaViaPeloDriverECorta()
         ConfigurarImpressao("Bematech MP-4200")
         My.Settings.CaminhoImprCaixa = "USB"
+        My.Settings.Vias_Impressao_Pedido_Ifood = "2"
         Dim porta As String = Saida("USB")
         ImpressaoPedidoIfood("Pedido 12")
-        Assert.Equal("Pedido 12" & vbLf & vbLf & vbCrLf & Esc & "m", LerBytes(porta))
+        Dim via As String = "Pedido 12" & vbLf & vbLf & vbCrLf & Esc & "m"
+        Assert.Equal(via & via, LerBytes(porta))
         Assert.False(File.Exists(Impressora))
     End Sub
 
