@@ -131,10 +131,8 @@ Public Class FormMP2032Testes
             Conectar(f, "USB")
             Assert.Equal({"Selecione um comando!!!!"}, Clicar(f, "btnComandoEspecial"))
             Marcar(f, "radioButtonAbrirGaveta")
-            ' Mono hands a Declare's String over as UTF-8 and copies it back by its length in chars:
-            ' the drawer's char 140 takes two bytes, so the copy-back throws once the command is sent.
-            Dim copia = Assert.Throws(Of Reflection.TargetInvocationException)(Sub() Clicar(f, "btnComandoEspecial"))
-            Assert.IsType(Of ArgumentException)(copia.InnerException)
+            Clicar(f, "btnComandoEspecial")
+            Assert.Equal(Esc & "v" & ChrW(&H8C), LerBytes(porta))
             For Each comando As String In {"radioButtonSaltoLinha", "radioButtonGuilhotinhaParcial", "radioButtonGuilhotinhaTotal"}
                 Marcar(f, comando)
                 Clicar(f, "btnComandoEspecial")

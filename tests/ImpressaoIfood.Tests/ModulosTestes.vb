@@ -85,7 +85,6 @@ Public Class ModulosTestes
         Dim porta As String = Saida("COM3")
         AberturaPortaImpressoraBematech()
         Assert.Equal("", LerBytes(porta))
-        ' Mono's copy-back of the drawer's char 140 throws after the command went out (see the tests tab); the module swallows it.
         Assert.Equal(False, AbrirGavetaBematechAutomatico("COM3"))
         Assert.Equal(Esc & "v" & ChrW(140), LerBytes(porta))
     End Sub
