@@ -41,7 +41,7 @@ Public Class Form1
         End Try
     End Sub
 
-    Private Sub Form1_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load, MyBase.Shown
+    Private Sub Form1_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Shown
         Try
             ConferirPasta_Criar_OU_Abrir_Pasta("C:\Taltedex_\Impressoes_")
             ConfiguracoesIfood()
@@ -58,12 +58,10 @@ Public Class Form1
 
     Private Sub NotifyIcon1_MouseDoubleClick(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles NotifyIcon1.MouseDoubleClick
         Me.Show()
-        Me.ShowInTaskbar = True
     End Sub
     Private Sub MinimizarRelogio()
         Me.Hide()
         NotifyIcon1.ShowBalloonTip(500)
-        Me.ShowInTaskbar = False
     End Sub
 
     Private Sub CheckBox1_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles cbxAutomaticoIfoodSim.CheckedChanged

@@ -103,7 +103,8 @@ Public Class Form1Testes
 
             f.btnMini.PerformClick()
             Assert.False(f.Visible)
-            Assert.False(f.ShowInTaskbar)
+            Disparar(f.NotifyIcon1, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))
+            Assert.True(f.Visible)
         End Using
     End Sub
 
