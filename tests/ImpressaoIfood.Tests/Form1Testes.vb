@@ -4,9 +4,13 @@ Public Class Form1Testes
     Private Shared Function AbrirForm1(Optional mostrar As Boolean = True) As Form1
         Dim f As Form1 = Abrir(Of Form1)()
         ' The window starts hidden in the tray; the user opens it with a double click there.
-        If mostrar Then Disparar(f.NotifyIcon1, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))
+        If mostrar Then DuploCliqueNaBandeja(f)
         Return f
     End Function
+
+    Private Shared Sub DuploCliqueNaBandeja(f As Form1)
+        Disparar(f.NotifyIcon1, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))
+    End Sub
 
     <Fact>
     Public Sub Inicio_PreencheOsCamposEEscondeNaBandeja()
@@ -31,7 +35,7 @@ Public Class Form1Testes
             Assert.Equal("Elgin", My.Settings.ModeloImpressoraSat)
             Assert.True(Directory.Exists("C:\Taltedex_\Impressoes_"))
 
-            Disparar(f.NotifyIcon1, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))
+            DuploCliqueNaBandeja(f)
             Assert.True(f.Visible)
         End Using
     End Sub
@@ -103,7 +107,7 @@ Public Class Form1Testes
 
             f.btnMini.PerformClick()
             Assert.False(f.Visible)
-            Disparar(f.NotifyIcon1, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))
+            DuploCliqueNaBandeja(f)
             Assert.True(f.Visible)
         End Using
     End Sub
