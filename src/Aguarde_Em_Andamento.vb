@@ -8,6 +8,9 @@ Module Aguarde_Em_Andamento
         If Application.OpenForms.OfType(Of FormAguarde)().Count > 0 Then
 
         Else
+            ' Cleared first so a leftover "Fechar" does not apply. It is cleared here, not on the
+            ' new thread, so a Finalizar_espera that comes before that thread runs still counts.
+            Fechar_Form_Aguarde = ""
             ' ShowDialog blocks, so it runs on its own background thread, which never keeps the
             ' process alive.
             Esperar = New Threading.Thread(AddressOf Abrir_Tela_Espera)
@@ -19,8 +22,6 @@ Module Aguarde_Em_Andamento
 
     End Sub
     Public Sub Abrir_Tela_Espera()
-        ' Cleared first so a leftover "Fechar" does not apply.
-        Fechar_Form_Aguarde = ""
         FormAguarde.ShowDialog()
 
     End Sub

@@ -189,8 +189,9 @@ Public Class Form1
                     Try
                         Dim diretorio2 As String = DiretorioImportIfood & "\" & Arquivo.Name
                         Dim ConteudoArquivo As String = ""
-                        ' The file is decoded as UTF-7 before accents are replaced.
-                        ConteudoArquivo = My.Computer.FileSystem.ReadAllText(diretorio2, Encoding.UTF7)
+                        ' The file is decoded as Latin-1, one character a byte, before accents are
+                        ' replaced.
+                        ConteudoArquivo = My.Computer.FileSystem.ReadAllText(diretorio2, Encoding.GetEncoding(28591))
                         ConteudoArquivo = RemoveAccentsIfood(ConteudoArquivo)
                         Dim CaminhoArquivo As String
                         'copiar para a pasta Ifood!
@@ -213,14 +214,16 @@ Public Class Form1
                                 Dim sw As New StreamWriter(CaminhoArquivo)
                                 sw.WriteLine(ConteudoArquivo)
                                 sw.Close()
+                            Else
+                                Continue For
                             End If
                         Catch ex As Exception
-
+                            Continue For
                         End Try
                         'deleta arquivo da pasta original!
                         Try
-                            ' This runs whether or not the copies above succeeded, because their
-                            ' errors are caught.
+                            ' Reached only once the Importar copy is written; else the original
+                            ' stays for a later tick.
                             My.Computer.FileSystem.DeleteFile(diretorio2)
                         Catch ex As Exception
 

@@ -119,7 +119,7 @@ Public Class Form1Testes
         My.Settings.CaminhoPastaPedidosIfood = pasta
         My.Settings.BuscarPedidosIfoodAutomatico = "Sim"
         Dim latin1 As Encoding = Encoding.GetEncoding(28591)
-        File.WriteAllText(Path.Combine(pasta, "pedido1.txt"), "Pedido 1" & vbCrLf & "Ação com pão" & vbCrLf, latin1)
+        File.WriteAllText(Path.Combine(pasta, "pedido1.txt"), "Pedido 1" & vbCrLf & "Ação com pão +Borda" & vbCrLf, latin1)
         File.WriteAllText(Path.Combine(pasta, "pedido2.txt"), "Pedido 2" & vbCrLf & "Café à moda" & vbCrLf, latin1)
         Dim impressos As New List(Of String)
         Try
@@ -136,7 +136,7 @@ Public Class Form1Testes
             My.Settings.BuscarPedidosIfoodAutomatico = ""
         End Try
         Dim pedidos = impressos.Where(Function(t) t.StartsWith("Pedido")).OrderBy(Function(t) t).ToList()
-        Assert.Equal("Pedido 1" & vbCrLf & "Acao com pao", pedidos(0).TrimEnd())
+        Assert.Equal("Pedido 1" & vbCrLf & "Acao com pao +Borda", pedidos(0).TrimEnd())
         Assert.Equal("Pedido 2" & vbCrLf & "Cafe a moda", pedidos(1).TrimEnd())
         Assert.Empty(Directory.GetFiles(pasta, "*.txt"))
         Assert.Empty(Directory.GetFiles(Path.Combine(pasta, "Importar")))
@@ -144,5 +144,14 @@ Public Class Form1Testes
         Assert.Equal(2, copias.Count)
         Assert.Contains("Acao com pao", copias(0))
         Assert.Contains("Cafe a moda", copias(1))
+
+        ' Where the Importar folder cannot be made, the order stays for a later tick.
+        Directory.Delete(Path.Combine(pasta, "Importar"))
+        File.WriteAllText(Path.Combine(pasta, "Importar"), "")
+        File.WriteAllText(Path.Combine(pasta, "pedido3.txt"), "Pedido 3")
+        Using f As New Form1
+            f.GetType().GetMethod("CopiarPedidoPastaIfood", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, Nothing)
+        End Using
+        Assert.True(File.Exists(Path.Combine(pasta, "pedido3.txt")))
     End Sub
 End Class

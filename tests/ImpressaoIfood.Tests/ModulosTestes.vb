@@ -5,6 +5,16 @@ Public Class ModulosTestes
         Assert.True(Esperar(Function() FormAberto("FormAguarde") IsNot Nothing, bombear:=False))
         Aguarde_Em_Andamento.Finalizar_espera()
         Assert.True(Esperar(Function() FormAberto("FormAguarde") Is Nothing, bombear:=False))
+        ' Work that ends at once: the close comes before the wait screen's thread has run.
+        For vez As Integer = 1 To 3
+            Dim aberta As Boolean = False
+            Aguarde_Em_Andamento.Iniciar_Espera()
+            Aguarde_Em_Andamento.sair_Tela_Aguardando()
+            Assert.True(Esperar(Function()
+                                    aberta = aberta OrElse FormAberto("FormAguarde") IsNot Nothing
+                                    Return aberta AndAlso FormAberto("FormAguarde") Is Nothing
+                                End Function, 10, bombear:=False))
+        Next
     End Sub
 
     <Fact>
