@@ -91,8 +91,12 @@ Public Class RawPrinterHelper
                             ' Start a page.
                             If StartPagePrinter(hPrinter) Then
                                 PrinterOpen = True
+                            Else
+                                EndDocPrinter(hPrinter)
                             End If
                         End If
+                        ' A document or page that did not start leaves nothing open.
+                        If Not PrinterOpen Then ClosePrinter(hPrinter)
                     End If
                 Catch ex As Exception
 
@@ -170,10 +174,9 @@ Public Class RawPrinterHelper
     End Function
     ''' <summary>
     ''' Sends the bytes with no character conversion, so the caller chooses the encoding and any
-    ''' control sequences.
+    ''' control sequences. Like SendStringToPrinter, it returns False when OpenPrint has not succeeded.
     ''' </summary>
     Public Function SendStringToPrinter2(ByVal szPrinterName As String, ByVal szString As Byte()) As Boolean
-        PrinterOpen = True
         If PrinterOpen Then
             Dim dwWritten As Integer = 0
             Dim lBytesDados As Integer

@@ -168,9 +168,12 @@ Public Class ModulosTestes
             prn.ClosePrint()
             Assert.False(prn.PrinterIsOpen)
             Assert.False(prn.SendStringToPrinterGrupo("CaixaRaw", "depois"))
-            ' SendStringToPrinter2 writes without OpenPrint: the spooler refuses a handle never opened.
+            ' SendStringToPrinter2 refuses to write without OpenPrint, and OpenPrint still opens after it.
             Assert.False(semAbrir.SendStringToPrinter2("CaixaRaw", {65}))
+            Assert.True(semAbrir.OpenPrint("CaixaRaw"))
+            Assert.True(semAbrir.SendStringToPrinter("CaixaRaw", "C"))
+            semAbrir.ClosePrint()
         End Using
-        Assert.Equal("AB" & Esc & "@", LerBytes(trabalho))
+        Assert.Equal("AB" & Esc & "@C", LerBytes(trabalho))
     End Sub
 End Class
