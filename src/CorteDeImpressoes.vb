@@ -127,13 +127,13 @@ Module CorteDeImpressoes
     End Function
 
     Public Function SaltosImpressaoPadrao(CaminhoImpressora) ' FUNÇÃO PARA SALTAR LINHAS
+        ' Converted from a String setting, so empty or non-numeric text throws, before the file is
+        ' opened. The caixa count applies even for the delivery printer. With 3, the file holds one
+        ' blank line and three dots.
+        Dim QtdVezes As Integer = My.MySettings.Default.SaltosImpressoraCaixa
         ' Overwritten on each call; the folder must already exist or this throws.
         Dim objWriter As New System.IO.StreamWriter("C:\Taltedex_\Impressoes_\SaltosImpressoraCaixa.txt")
         objWriter.WriteLine("")
-        ' Converted from a String setting, so empty or non-numeric text throws. The caixa count
-        ' applies even for the delivery printer. With 3, the file holds one blank line and three
-        ' dots.
-        Dim QtdVezes As Integer = My.MySettings.Default.SaltosImpressoraCaixa
         For i As Integer = 0 To QtdVezes - 1
             objWriter.WriteLine(".")
         Next

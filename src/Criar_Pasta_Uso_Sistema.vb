@@ -119,7 +119,8 @@ Module Criar_Pasta_Uso_Sistema
                 End If
                 contador += 1
 
-                If contador > 1 Then
+                ' The first piece alone (a drive such as "C:") is skipped, unless it is the whole path.
+                If contador > 1 Or Array1.Length = 1 Then
                     If Not System.IO.Directory.Exists(Pasta_Para_Uso) Then
 
                         System.IO.Directory.CreateDirectory(Pasta_Para_Uso)

@@ -206,9 +206,7 @@ Module ImpressaoCupomSatMp4200
                 End If
 
             Else
-                ' This message shows iRetorno, the shared value from an earlier call, not the
-                ' result of the configure call.
-                MsgBox("Não foi possivel imprimir, verifique a impressora. Retorno: " & iRetorno & "")
+                MsgBox("Não foi possivel imprimir, verifique a impressora. Retorno: " & iRetornoI & "")
             End If
 
         Catch ex As Exception
@@ -302,7 +300,7 @@ Module ImpressaoCupomSatMp4200
                 End If
 
             Else
-                MsgBox("Não foi possivel imprimir, verifique a impressora. Retorno: " & iRetorno & "")
+                MsgBox("Não foi possivel imprimir, verifique a impressora. Retorno: " & iRetornoI & "")
             End If
 
         Catch ex As Exception
@@ -398,7 +396,7 @@ Module ImpressaoCupomSatMp4200
                 End If
 
             Else
-                MsgBox("Não foi possivel imprimir, verifique a impressora. Retorno: " & iRetorno & "")
+                MsgBox("Não foi possivel imprimir, verifique a impressora. Retorno: " & iRetornoI & "")
             End If
 
         Catch ex As Exception

@@ -36,8 +36,8 @@ Module ImpressaoIfood
     Public dadosLocalEntrega As String
     Dim prn As New RawPrinterHelper
     ''' <summary>
-    ''' This is read once, when the module initializes. Later changes to the setting do not reach
-    ''' PrinterName.
+    ''' This is read when the module initializes and again for each copy ImpressaoPedidoIfood
+    ''' prints, so a printer path saved later is used.
     ''' </summary>
     Dim PrinterName As String = My.Settings.CaminhoImpressoraIfood
     Dim ImpressaoPadrao As Thread
@@ -146,19 +146,18 @@ Module ImpressaoIfood
     Public Function ImpressaoPedidoIfood(ByVal CupomIfood) As Object
         Try
 
-            ' The constructor overwrites any earlier receipt, so each call prints only this order.
-            ' The same path is read back below.
-            Dim online As New System.IO.StreamWriter("C:\Taltedex_\Impressoes_\CupomPedidoIfood.txt")
-            online.WriteLine(CupomIfood)
-
             If My.Settings.SaltosImpressoraIfood = "" Then
                 My.Settings.SaltosImpressoraIfood = "1"
             End If
 
 
-            ' The setting is text converted here. A non-numeric value throws, the catch swallows
-            ' it, and nothing is printed.
+            ' The setting is text converted here, before the receipt file is opened. A non-numeric
+            ' value throws, the catch swallows it, and nothing is printed.
             Dim saltoLinhas As Integer = My.Settings.SaltosImpressoraIfood
+            ' The constructor overwrites any earlier receipt, so each call prints only this order.
+            ' The same path is read back below.
+            Dim online As New System.IO.StreamWriter("C:\Taltedex_\Impressoes_\CupomPedidoIfood.txt")
+            online.WriteLine(CupomIfood)
             Dim contador2 As Integer
             ' This writes exactly saltoLinhas blank lines. For example, "3" adds three lines, and
             ' 0 or a negative value adds none.
@@ -183,6 +182,7 @@ Module ImpressaoIfood
                 Dim strTelefone As String = ""
 
                 Dim CaminhoImpressoraIfood As String = My.Settings.CaminhoImpressoraIfood
+                PrinterName = CaminhoImpressoraIfood
                 Dim ModeloImpressoraIfood As String = My.Settings.ModeloImpressoraIfood
 
                 If My.Settings.UsarImpressaoVipPrinter.ToUpper = "SIM" Then
@@ -211,7 +211,7 @@ Module ImpressaoIfood
                 If layoutPorDll = "nao" Then
 
                     Dim Orientacao2 As String = orientacao
-                    Dim OrientacaoFinal As String = 0
+                    Dim OrientacaoFinal As String = ""
                     If Orientacao2 = "Direita" Then
                         OrientacaoFinal = eRight
                     End If
@@ -223,7 +223,7 @@ Module ImpressaoIfood
                     End If
 
                     Dim TamanhoLetra2 As String = My.Settings.TamCaixa
-                    Dim TamanhoLetraFinal As String = 0
+                    Dim TamanhoLetraFinal As String = ""
                     If TamanhoLetra2 = "G" Then
                         TamanhoLetraFinal = eBigCharOff
                     End If

@@ -201,9 +201,9 @@ Module Impressao_VipPrinter
             End If
 
             'saltos
-            If SaltosImpressoraCaixa > 0 Then 'Saltos
+            For salto As Integer = 1 To SaltosImpressoraCaixa 'Saltos
                 p.NewLine()
-            End If
+            Next
 
             p.PartialPaperCut()
             p.PrintDocument()
@@ -327,9 +327,9 @@ Module Impressao_VipPrinter
             End If
 
             'saltos
-            If SaltosImpressoraCaixa > 0 Then 'Saltos
+            For salto As Integer = 1 To SaltosImpressoraCaixa 'Saltos
                 p.NewLine()
-            End If
+            Next
 
             p.PartialPaperCut()
             p.PrintDocument()
@@ -599,9 +599,9 @@ Module Impressao_VipPrinter
 
             End Try
 
-            If SaltosImpressoraCaixa > 0 Then 'Saltos
+            For salto As Integer = 1 To SaltosImpressoraCaixa 'Saltos
                 p.NewLine()
-            End If
+            Next
             p.PartialPaperCut()
             p.PrintDocument()
             Return True

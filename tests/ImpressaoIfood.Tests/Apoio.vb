@@ -3,9 +3,8 @@ Imports System.Reflection
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Helpers shared by the tests: a scratch folder, the printer file every print goes to (the
-''' module ImpressaoIfood reads the printer path once), waiting while forms process their
-''' messages, and closing the message boxes the program shows.
+''' Helpers shared by the tests: a scratch folder, the printer file every print goes to, waiting
+''' while forms process their messages, and closing the message boxes the program shows.
 ''' </summary>
 Module Apoio
     Public ReadOnly Impressora As String = Path.Combine(Path.GetTempPath(), "ImpressaoIfoodTestes", "impressora.txt")

@@ -72,7 +72,7 @@ Public Class ImpressaoTestes
         Dim trabalho As String = Saida(Impressora)
         ImpressaoPedidoIfood("Pedido 14")
         Assert.Equal(Esc & "@" & Esc & "a" & ChrW(0) & ChrW(29) & "!" & ChrW(0) & Esc & "!" & ChrW(1) & "Pedido 14" & vbLf & vbLf & vbLf &
-                     Esc & "!" & ChrW(0) & vbLf & ChrW(29) & "VB" & ChrW(0), LerBytes(trabalho))
+                     Esc & "!" & ChrW(0) & vbLf & vbLf & ChrW(29) & "VB" & ChrW(0), LerBytes(trabalho))
         Assert.False(File.Exists(Impressora))
     End Sub
 End Class
