@@ -106,21 +106,21 @@ Module Criar_Pasta_Uso_Sistema
 
             Dim QuebrandoPasta As String = Pasta_Para_Uso
             ' Splits on backslash only, so "C:\a\b" gives three pieces: "C:", "a", "b".
-            Dim Array1 = QuebrandoPasta.Split("\")
+            Dim PartesPasta = QuebrandoPasta.Split("\")
             Dim contador As Integer = 0
 
-            Dim xarray_montado As String = ""
+            Dim PastaMontada As String = ""
 
-            For Each componentes_pasta As String In Array1
-                If xarray_montado = "" Then
-                    xarray_montado = componentes_pasta
+            For Each componentes_pasta As String In PartesPasta
+                If PastaMontada = "" Then
+                    PastaMontada = componentes_pasta
                 Else
-                    xarray_montado = xarray_montado & "\" & componentes_pasta
+                    PastaMontada = PastaMontada & "\" & componentes_pasta
                 End If
                 contador += 1
 
                 ' The first piece alone (a drive such as "C:") is skipped, unless it is the whole path.
-                If contador > 1 Or Array1.Length = 1 Then
+                If contador > 1 Or PartesPasta.Length = 1 Then
                     If Not System.IO.Directory.Exists(Pasta_Para_Uso) Then
 
                         System.IO.Directory.CreateDirectory(Pasta_Para_Uso)

@@ -41,7 +41,7 @@ Public Class Form1
         End Try
     End Sub
 
-    Private Sub Form1_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Shown
+    Private Sub Form1_Shown(sender As System.Object, e As System.EventArgs) Handles MyBase.Shown
         Try
             ConferirPasta_Criar_OU_Abrir_Pasta("C:\Taltedex_\Impressoes_")
             ConfiguracoesIfood()
@@ -50,7 +50,7 @@ Public Class Form1
             My.Settings.ModeloImpressoraSat = cbxModeloImpressoraIfood.Text
             My.Settings.CaminhoImprCaixa = txtCaminhoImpressora.Text
             ' The form starts hidden in the tray. Double-clicking the tray icon shows it again.
-            MinimizarRelogio()
+            MinimizarParaBandeja()
         Catch ex As Exception
 
         End Try
@@ -59,12 +59,12 @@ Public Class Form1
     Private Sub NotifyIcon1_MouseDoubleClick(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles NotifyIcon1.MouseDoubleClick
         Me.Show()
     End Sub
-    Private Sub MinimizarRelogio()
+    Private Sub MinimizarParaBandeja()
         Me.Hide()
         NotifyIcon1.ShowBalloonTip(500)
     End Sub
 
-    Private Sub CheckBox1_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles cbxAutomaticoIfoodSim.CheckedChanged
+    Private Sub cbxAutomaticoIfoodSim_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles cbxAutomaticoIfoodSim.CheckedChanged
         Try
             If cbxAutomaticoIfoodSim.Checked = True Then
                 ' The two checkboxes act as one choice. Unchecking the other box fires its
@@ -337,7 +337,7 @@ Public Class Form1
         Return text
     End Function
     Private Sub btnMini_Click(sender As System.Object, e As System.EventArgs) Handles btnMini.Click
-        MinimizarRelogio()
+        MinimizarParaBandeja()
     End Sub
 
     Private Sub GroupBox2_Enter(sender As System.Object, e As System.EventArgs) Handles GroupBox2.Enter

@@ -6,7 +6,7 @@ Partial Public Class FormMP2032
     ''' body and footer, first from the Pedido settings (order receipts), then from the Padrao
     ''' settings (default receipts). It only reads My.Settings and saves nothing.
     ''' </summary>
-    Private Sub CarregarConfiguracaotanhoImpressoes()
+    Private Sub CarregarConfiguracaoTamanhoImpressoes()
         '----------tamanho da letra-----------
         If My.Settings.CabtLetraPedido = "1" Then
             ' Every branch sets all three buttons, so exactly one ends up checked whether or not
@@ -122,18 +122,16 @@ Partial Public Class FormMP2032
         '     Cabeçalho Padao
         'tamanho da letra
         If My.Settings.CabTLetraPadrao = "1" Then
-            ' radCabComprimentoPadao is the "1" choice for the default header, the counterpart of
-            ' radCabComprimido above.
-            radCabComprimentoPadao.Checked = True
+            radCabComprimidoPadao.Checked = True
             radCabNormalPadao.Checked = False
             radCabElitePadrao.Checked = False
         ElseIf My.Settings.CabTLetraPadrao = "2" Then
             radCabNormalPadao.Checked = True
             radCabElitePadrao.Checked = False
-            radCabComprimentoPadao.Checked = False
+            radCabComprimidoPadao.Checked = False
         ElseIf My.Settings.CabTLetraPadrao = "3" Then
             radCabElitePadrao.Checked = True
-            radCabComprimentoPadao.Checked = False
+            radCabComprimidoPadao.Checked = False
             radCabNormalPadao.Checked = False
         End If
         'estilo da Letra

@@ -69,6 +69,6 @@ Partial Class FormMP2032
     Private WithEvents GroupBox32 As System.Windows.Forms.GroupBox
     Private WithEvents radCabElitePadrao As System.Windows.Forms.RadioButton
     Private WithEvents radCabNormalPadao As System.Windows.Forms.RadioButton
-    Private WithEvents radCabComprimentoPadao As System.Windows.Forms.RadioButton
+    Private WithEvents radCabComprimidoPadao As System.Windows.Forms.RadioButton
     Private WithEvents GroupBox33 As System.Windows.Forms.GroupBox
 End Class

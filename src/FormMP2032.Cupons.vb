@@ -217,7 +217,7 @@ Partial Public Class FormMP2032
 
         ' Same size codes and fallback as the order print. With no size checked, TLetra stays 1
         ' for the header or carries over from the section before.
-        If radCabComprimentoPadao.Checked = True Then
+        If radCabComprimidoPadao.Checked = True Then
             TLetra = 1
         ElseIf radCabNormalPadao.Checked = True Then
             TLetra = 2
@@ -332,7 +332,7 @@ Partial Public Class FormMP2032
     Private Sub SalvarConfiguracaoCupomPadraoMP2032()
         ' With no size checked, the stored size setting is left unchanged, while the four flags
         ' are always overwritten.
-        If (radCabComprimentoPadao.Checked = True) Then
+        If (radCabComprimidoPadao.Checked = True) Then
             My.Settings.CabTLetraPadrao = 1
         ElseIf (radCabNormalPadao.Checked = True) Then
             My.Settings.CabTLetraPadrao = 2

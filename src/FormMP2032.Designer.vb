@@ -74,7 +74,7 @@ Partial Class FormMP2032
         Me.GroupBox32 = New System.Windows.Forms.GroupBox()
         Me.radCabElitePadrao = New System.Windows.Forms.RadioButton()
         Me.radCabNormalPadao = New System.Windows.Forms.RadioButton()
-        Me.radCabComprimentoPadao = New System.Windows.Forms.RadioButton()
+        Me.radCabComprimidoPadao = New System.Windows.Forms.RadioButton()
         Me.GroupBox33 = New System.Windows.Forms.GroupBox()
         Me.ckbxCabEnfatizadoPadrao = New System.Windows.Forms.CheckBox()
         Me.ckbxCabExpandidoPadao = New System.Windows.Forms.CheckBox()
@@ -1007,7 +1007,7 @@ Partial Class FormMP2032
         '
         Me.GroupBox32.Controls.Add(Me.radCabElitePadrao)
         Me.GroupBox32.Controls.Add(Me.radCabNormalPadao)
-        Me.GroupBox32.Controls.Add(Me.radCabComprimentoPadao)
+        Me.GroupBox32.Controls.Add(Me.radCabComprimidoPadao)
         Me.GroupBox32.Location = New System.Drawing.Point(544, 31)
         Me.GroupBox32.Margin = New System.Windows.Forms.Padding(4)
         Me.GroupBox32.Name = "GroupBox32"
@@ -1041,17 +1041,17 @@ Partial Class FormMP2032
         Me.radCabNormalPadao.Text = "Normal"
         Me.radCabNormalPadao.UseVisualStyleBackColor = True
         '
-        'radCabComprimentoPadao
+        'radCabComprimidoPadao
         '
-        Me.radCabComprimentoPadao.AutoSize = True
-        Me.radCabComprimentoPadao.Location = New System.Drawing.Point(28, 22)
-        Me.radCabComprimentoPadao.Margin = New System.Windows.Forms.Padding(4)
-        Me.radCabComprimentoPadao.Name = "radCabComprimentoPadao"
-        Me.radCabComprimentoPadao.Size = New System.Drawing.Size(103, 21)
-        Me.radCabComprimentoPadao.TabIndex = 0
-        Me.radCabComprimentoPadao.TabStop = True
-        Me.radCabComprimentoPadao.Text = "Comprimido"
-        Me.radCabComprimentoPadao.UseVisualStyleBackColor = True
+        Me.radCabComprimidoPadao.AutoSize = True
+        Me.radCabComprimidoPadao.Location = New System.Drawing.Point(28, 22)
+        Me.radCabComprimidoPadao.Margin = New System.Windows.Forms.Padding(4)
+        Me.radCabComprimidoPadao.Name = "radCabComprimidoPadao"
+        Me.radCabComprimidoPadao.Size = New System.Drawing.Size(103, 21)
+        Me.radCabComprimidoPadao.TabIndex = 0
+        Me.radCabComprimidoPadao.TabStop = True
+        Me.radCabComprimidoPadao.Text = "Comprimido"
+        Me.radCabComprimidoPadao.UseVisualStyleBackColor = True
         '
         'GroupBox33
         '

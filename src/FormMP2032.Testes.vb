@@ -105,7 +105,7 @@ Partial Public Class FormMP2032
         cbPorta.Items.Add("LPT3")
         cbPorta.Items.Add("ETHERNET")
 
-        CarregarConfiguracaotanhoImpressoes()
+        CarregarConfiguracaoTamanhoImpressoes()
         Centralizar_Form()
     End Sub
 

@@ -4,7 +4,7 @@ Public Class ImpressaoTestes
     Private Const PastaImpressoes As String = "C:\Taltedex_\Impressoes_"
 
     Public Sub New()
-        ' Form1_Load makes sure this folder exists before any order prints.
+        ' Form1_Shown makes sure this folder exists before any order prints.
         ConferirPasta_Criar_OU_Abrir_Pasta(PastaImpressoes)
     End Sub
 
