@@ -8,7 +8,7 @@ Imports Vip.Printer
 Module ImpressaoIfood
 
 #Region "Variaveis Globais para OEstoque"
-    Public contador As Integer = "0"
+    Public contador As Integer = 0
     Dim item As New ListViewItem
     Dim incluindo As Boolean
     Dim nomePc As String = System.Environment.MachineName
@@ -188,7 +188,7 @@ Module ImpressaoIfood
                 If My.Settings.UsarImpressaoVipPrinter.ToUpper = "SIM" Then
                     VipPrinter_Cupom(arquivo, strStore, strCnpj, strTelefone, CaminhoImpressoraIfood, ModeloImpressoraIfood)
                 Else
-                    ReimprimirCupomPedidoIfood("C:\Taltedex_\Impressoes_\CupomPedidoIfood.txt", PrinterName)
+                    ReimprimirCupomPedidoIfood(arquivo, PrinterName)
                 End If
 
             Next contador
@@ -210,15 +210,14 @@ Module ImpressaoIfood
                 orientacao = My.Settings.OrientCaixa
                 If layoutPorDll = "nao" Then
 
-                    Dim Orientacao2 As String = orientacao
                     Dim OrientacaoFinal As String = ""
-                    If Orientacao2 = "Direita" Then
+                    If orientacao = "Direita" Then
                         OrientacaoFinal = eRight
                     End If
-                    If Orientacao2 = "Esquerda" Then
+                    If orientacao = "Esquerda" Then
                         OrientacaoFinal = eLeft
                     End If
-                    If Orientacao2 = "Centro" Then
+                    If orientacao = "Centro" Then
                         OrientacaoFinal = eCentre
                     End If
 
@@ -309,7 +308,6 @@ Module ImpressaoIfood
                         ' An unmatched orientation leaves TextoOrientacoes empty, so only the size
                         ' tags are sent.
                         Dim Orientacao2 As String = My.Settings.OrientCaixa
-                        Dim OrientacaoFinal As String = 0
                         If Orientacao2 = "Direita" Then
                             TextoOrientacoes = "<ad>" + TextoFinalCupom1 + "</ad>"
                         End If
@@ -323,7 +321,6 @@ Module ImpressaoIfood
                         End If
 
                         Dim TamanhoLetra2 As String = My.Settings.TamCaixa
-                        Dim TamanhoLetraFinal As String = 0
                         If TamanhoLetra2 = "G" Then
                             TextoOrientacoes = "<da>" + TextoOrientacoes + "</da>"
                         End If
