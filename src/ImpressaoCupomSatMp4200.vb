@@ -624,8 +624,8 @@ Module ImpressaoCupomSatMp4200
         Dim BarcodeWidth As Integer = 0
 
 
-        BarcodeType = Convert.ToInt32("53")
-        BarcodeOption = Convert.ToInt32("1")
+        BarcodeType = 53
+        BarcodeOption = 1
         BarcodeWidth = 0
         BarcodeHRI = 0
         BarcodeHeight = 1

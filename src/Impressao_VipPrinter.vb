@@ -20,8 +20,8 @@ Module Impressao_VipPrinter
             Dim imageHeight As Integer = LogoPadraoVipPrinter.Height
 
 
-            Dim newImageWidth As Integer = Integer.Parse("200")
-            Dim newImageHeight As Integer = Integer.Parse("200")
+            Dim newImageWidth As Integer = 200
+            Dim newImageHeight As Integer = 200
 
             Using newImage As New Bitmap(newImageWidth, newImageHeight)
                 ' The three points are the upper-left, upper-right and lower-left corners, so the
@@ -32,8 +32,8 @@ Module Impressao_VipPrinter
                     grafico.DrawImage(LogoPadraoVipPrinter, destPoints)
                 End Using
 
-                Dim horzRes As Single = Single.Parse("96")
-                Dim vertRes As Single = Single.Parse("96")
+                Dim horzRes As Single = 96
+                Dim vertRes As Single = 96
                 newImage.SetResolution(horzRes, vertRes)
 
                 newImage.Save(PastaArquivo, ImageFormat.Png)
