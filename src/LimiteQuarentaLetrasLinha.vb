@@ -9,7 +9,7 @@ Module LimiteQuarentaLetrasLinha
     ''' The limit is fixed at 40. For example, a 95-character line becomes lines of 40, 40 and 15,
     ''' while a line of exactly 40 stays whole. On any exception the result is the empty string.
     ''' </summary>
-    Public Function LimitarQuararentaLetraLinha(EntradaTexto)
+    Public Function LimitarQuarentaLetraLinha(EntradaTexto)
         Dim retorno As String = ""
         Dim limite As Integer = 40
         Try
@@ -185,10 +185,10 @@ Module LimiteQuarentaLetrasLinha
 
     End Function
     ''' <summary>
-    ''' Same steps and same 40-character limit as LimitarQuararentaLetraLinha, including returning
+    ''' Same steps and same 40-character limit as LimitarQuarentaLetraLinha, including returning
     ''' the empty string on an exception.
     ''' </summary>
-    Public Function LimitarQuararentaLetraLinhaAutomatico(EntradaTexto)
+    Public Function LimitarQuarentaLetraLinhaAutomatico(EntradaTexto)
         Dim retorno As String = ""
         Dim limite As Integer = 40
         Try

@@ -36,10 +36,10 @@ Public Class ModulosTestes
     Public Sub Limite_QuebraLinhasLongasSemPerderLetras()
         Dim linha95 As String = New String("a"c, 40) & New String("b"c, 40) & New String("c"c, 15)
         Assert.Equal("curta" & vbCrLf & New String("a"c, 40) & vbCrLf & New String("b"c, 40) & vbCrLf & New String("c"c, 15),
-                     LimitarQuararentaLetraLinha("curta" & vbCrLf & linha95))
+                     LimitarQuarentaLetraLinha("curta" & vbCrLf & linha95))
         ' 81 letters leave one after two full lines: it must not be lost.
         Dim linha81 As String = New String("x"c, 80) & "z"
-        Assert.Equal(New String("x"c, 40) & vbCrLf & New String("x"c, 40) & vbCrLf & "z", LimitarQuararentaLetraLinhaAutomatico(linha81))
+        Assert.Equal(New String("x"c, 40) & vbCrLf & New String("x"c, 40) & vbCrLf & "z", LimitarQuarentaLetraLinhaAutomatico(linha81))
         Assert.Equal("abcd" & vbCrLf & "efgh" & vbCrLf & "i", LimitarCaracterPorLinha("abcdefghi", 4))
         Assert.Equal("abcdefghi", LimitarCaracterPorLinha("abcdefghi", ""))
         Assert.Throws(Of InvalidCastException)(Function() LimitarCaracterPorLinha("abc", "x"))
